@@ -17,7 +17,7 @@ Public Class Form1
     Dim wertezaehler As Integer
     Dim spgJ6max, stromJ8max, spgJ10max, spgJ8max, spgJ6min, stromJ8min, spgJ10min, spgJ8min As Double
     Dim Spgeingabe As Double
-    Dim DauWert As UInt16
+    Dim Dauwert As UInt16
     Dim StopFlag As Boolean
     Dim Dauwertarray(1) As Byte
 
